@@ -156,10 +156,16 @@ Partial Public Class Form1
     End Sub
 
     Private Sub CB_Special_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CB_Special.CheckedChanged
-
+        Me.MenuItem6.Checked = Me.CB_Special.Checked
     End Sub
 
     Private Sub MenuItem6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem6.Click
+        Me.CB_Special.Checked = Not Me.MenuItem6.Checked
+    End Sub
 
+    Private Sub MenuItem5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem5.Click
+        MsgBox("Pick the characters with the checkboxes or the Options menu; custom takes your own characters." & vbCrLf & _
+            "Set the length with the slider and press ""Generator Pasword""." & vbCrLf & _
+            "The password appears at the top.")
     End Sub
 End Class
