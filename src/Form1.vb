@@ -26,7 +26,7 @@ Partial Public Class Form1
         Me.LB_SD_OUT.Text = "Password Lenth: " & Me.TB_NUMBER.Value
     End Sub
 
-    Private Sub CheckBox1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CB_UPER.CheckedChanged
+    Private Sub CB_UPER_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CB_UPER.CheckedChanged
         Me.MU_CB_UPER.Checked = Me.CB_UPER.Checked
 
     End Sub
@@ -52,7 +52,7 @@ Partial Public Class Form1
         Me.CB_NUMBER.Checked = Not Me.MU_CB_number.Checked
     End Sub
 
-    Private Sub CB_NUMBERS_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CB_NUMBER.CheckedChanged
+    Private Sub CB_NUMBER_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CB_NUMBER.CheckedChanged
         Me.MU_CB_number.Checked = Me.CB_NUMBER.Checked
 
     End Sub
@@ -120,7 +120,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub CheckBox4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CB_custom.CheckedChanged
+    Private Sub CB_custom_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CB_custom.CheckedChanged
         Me.MU_CB_custom.Checked = Me.CB_custom.Checked
         Me.MU_CB_UPER.Checked = Me.CB_UPER.Checked
         Me.MU_CB_lower.Checked = Me.CB_LOWER.Checked
